@@ -31,6 +31,9 @@ Public Class MDIUniversidad
         daAlumnos = New OleDbDataAdapter("SELECT * FROM Alumnos", cn)
         daAsignaturas = New OleDbDataAdapter("SELECT * FROM Asignaturas", cn)
         daNotas = New OleDbDataAdapter("SELECT * FROM Notas", cn)
+        ' IdNota lo numera la base de datos: con el esquema, la columna se numera sola en las
+        ' notas nuevas a partir de la última leída.
+        daNotas.MissingSchemaAction = MissingSchemaAction.AddWithKey
 
         ' Rellenamos el objeto DataSet con las tres tablas que necesita
         ' nuestra aplicación, al mismo tiempo que le ponemos sus respectivos

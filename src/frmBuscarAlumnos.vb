@@ -4,6 +4,8 @@ Public Class frmBuscarAlumnos
     Private Sub frmBuscarAlumnos_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Index 0 means record number; any other index searches by surname.
         Me.ToolStripCmbCriterio.SelectedIndex = 0
+        ' Mono da ancho cero a un ToolStripTextBox vacío: el mínimo conserva el del diseño.
+        Me.ToolStripTxtBuscar.TextBox.MinimumSize = New Size(100, 0)
         Me.DataGridViewAlumnos.AllowUserToAddRows = False
         Me.DataGridViewAlumnos.AllowUserToDeleteRows = False
         Me.DataGridViewAlumnos.ReadOnly = True
