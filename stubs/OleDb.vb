@@ -7,18 +7,13 @@ Namespace Global.System.Data.OleDb
 
     Public Class OleDbConnection
         Friend ReadOnly Conexión As New SqliteConnection
-        Private cadena As String
 
         ' Data Source se lee como ruta de esta máquina: la barra invertida que el programa pone
         ' delante del nombre del fichero pasa a ser el separador local.
-        Public Property ConnectionString() As String
-            Get
-                Return cadena
-            End Get
+        Public WriteOnly Property ConnectionString() As String
             Set(ByVal value As String)
                 Dim partes As New Common.DbConnectionStringBuilder
                 partes.ConnectionString = value
-                cadena = value
                 Conexión.ConnectionString = "Data Source=" & _
                     CStr(partes("Data Source")).Replace("\"c, IO.Path.DirectorySeparatorChar) & ";FailIfMissing=True"
             End Set
