@@ -35,10 +35,7 @@ Namespace Global.System.Data.OleDb
             Adaptador = New SqliteDataAdapter(selectCommandText, selectConnection.Conexión)
         End Sub
 
-        Public Property MissingSchemaAction() As MissingSchemaAction
-            Get
-                Return Adaptador.MissingSchemaAction
-            End Get
+        Public WriteOnly Property MissingSchemaAction() As MissingSchemaAction
             Set(ByVal value As MissingSchemaAction)
                 Adaptador.MissingSchemaAction = value
             End Set

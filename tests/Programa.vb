@@ -20,11 +20,7 @@ Friend Class Programa
 
     Friend Sub New(Optional ByVal datos As String = "")
         nombreBBDD = IO.Path.GetTempFileName()
-        Using cnx As New SqliteConnection("Data Source=" & CStr(nombreBBDD)), _
-              orden As New SqliteCommand(IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Universidad.sql")) & datos, cnx)
-            cnx.Open()
-            orden.ExecuteNonQuery()
-        End Using
+        Consultar(IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Universidad.sql")) & datos)
         ds = New DataSet
         Principal = New MDIUniversidad
         Principal.Show()
@@ -44,7 +40,7 @@ Friend Class Programa
         Return mensajes.SingleOrDefault()
     End Function
 
-    ' Lee el fichero de la base de datos, sin pasar por el programa
+    ' Lee o escribe el fichero de la base de datos, sin pasar por el programa
     Friend Function Consultar(ByVal sql As String) As Object
         Using cnx As New SqliteConnection("Data Source=" & CStr(nombreBBDD)), orden As New SqliteCommand(sql, cnx)
             cnx.Open()
