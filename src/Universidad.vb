@@ -28,7 +28,7 @@ Module Universidad
             MessageBox.Show("El expediente debe tener 6 digitos", "Validación de expediente", _
                             MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
-            If Not IsNumeric(expediente) Then
+            If Not expediente Like "######" Then
                 MessageBox.Show("El expediente debe ser numérico", "Validación de expediente", _
                                 MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else

@@ -20,8 +20,8 @@ Public Class frmBuscarAlumnos
             If Me.ToolStripTxtBuscar.Text = "" Or Not IsNumeric(Me.ToolStripTxtBuscar.Text) Then
                 strFiltrador = ""
             Else
-                ' The value goes in unquoted because it already passed IsNumeric.
-                strFiltrador = "Expediente =" & Me.ToolStripTxtBuscar.Text
+                ' The value goes in quoted, as text like the column; IsNumeric already kept quotes out.
+                strFiltrador = "Expediente ='" & Me.ToolStripTxtBuscar.Text & "'"
             End If
         Else
             strFiltrador = "Apellidos LIKE '%" & EscaparLike(Me.ToolStripTxtBuscar.Text) & "%'"
@@ -78,7 +78,10 @@ Public Class frmBuscarAlumnos
 
     Private Sub DataGridViewAlumnos_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGridViewAlumnos.DoubleClick
         Dim frm As frmEditarAlumno
+        ' Sin alumnos en la rejilla no hay ninguno que editar.
+        If Me.DataGridViewAlumnos.CurrentRow Is Nothing Then Exit Sub
         frm = New frmEditarAlumno
         frm.ShowDialog()
+        frm.Dispose()
     End Sub
 End Class

@@ -97,7 +97,7 @@ Public Class frmNotas
         ' Se buscan las anteriores y se recorren todas para comprobar si alguna 
         ' es mayor o igual a cinco.
         ' Se buscan todas las notas anteriores de una asignatura.
-        coincidentes = ds.Tables("Notas").Select("Expediente ='" & txtExpediente.Text.Replace("'", "''") & _
+        coincidentes = ds.Tables("Notas").Select("Expediente ='" & alumno("Expediente").Replace("'", "''") & _
         "' AND CodigoAsignatura = '" & txtCodigo.Text.Replace("'", "''") & "'", "Fecha")
         If coincidentes.Length <> 0 Then
             ' Si las hay se comprueba cuál es la más reciente.
@@ -134,7 +134,7 @@ Public Class frmNotas
         ' Primero se comprueba que no esté introducida esa misma nota.
         ' Ya que el alumno no puede afrontar dos veces la misma asignatura 
         ' el mismo día.
-        If ds.Tables("Notas").Select("Expediente ='" & txtExpediente.Text.Replace("'", "''") & _
+        If ds.Tables("Notas").Select("Expediente ='" & alumno("Expediente").Replace("'", "''") & _
         "' AND CodigoAsignatura = '" & txtCodigo.Text.Replace("'", "''") & _
         "' AND Fecha =#" & dtpFecha.Value.Month & "/" & dtpFecha.Value.Day & "/" & dtpFecha.Value.Year & "#").Length <> 0 Then
             ' Equality on Fecha only matches because new rows store the date without time. The
@@ -155,7 +155,7 @@ Public Class frmNotas
         ' Se crea el nuevo registro.
         nuevo = ds.Tables("Notas").NewRow
         ' Se inicializan los campos
-        nuevo("Expediente") = txtExpediente.Text
+        nuevo("Expediente") = alumno("Expediente")
         nuevo("CodigoAsignatura") = txtCodigo.Text
         ' Storing only the date keeps the same-date filter and the later-than check consistent.
         ' Time of day from the picker would break the equality match.

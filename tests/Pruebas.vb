@@ -36,7 +36,8 @@ Public Class PruebasNuevoAlumno
                 {"", "El expediente debe tener 6 digitos"},
                 {año & "1O01", "El expediente debe ser numérico"},
                 {((Now.Year + 1) Mod 100).ToString("00") & "1001", "Los dos primeros dígitos deben coindidir con los dos últimos dígitos del año actual"},
-                {año & "3001", "El tercer dígito debe ser 1 para Escuela o 2 para Facultad"}}
+                {año & "3001", "El tercer dígito debe ser 1 para Escuela o 2 para Facultad"},
+                {año & Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator & "001", "El expediente debe ser numérico"}}
             For Each caso In casos
                 frm.txtExpediente.Text = caso.Key
                 Assert.Equal(caso.Value, p.Pulsar(frm.btnAñadir))
@@ -78,6 +79,7 @@ Public Class PruebasBuscarAlumnos
             Assert.Equal("262003", Encontrados(frm))
             Assert.Null(Buscar(p, frm, 0, ""))
             Assert.Equal("261001,261002,262003", Encontrados(frm))
+            Assert.Equal("No hay alumnos que respondan a ese criterio", Buscar(p, frm, 0, "261,002"))
             Assert.Equal("No hay alumnos que respondan a ese criterio", Buscar(p, frm, 1, "RUIZ"))
             Assert.Equal(0, frm.DataGridViewAlumnos.Rows.Count)
         End Using
@@ -88,6 +90,7 @@ Public Class PruebasBuscarAlumnos
         Using p As New Programa(alumnos)
             Dim frm = p.Abrir(Of frmBuscarAlumnos)(p.Principal.DeshacerToolStripMenuItem)
             Dim dobleClic As Reflection.MethodInfo = GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            dobleClic.Invoke(frm.DataGridViewAlumnos, {EventArgs.Empty})
             Buscar(p, frm, 0, "")
             frm.DataGridViewAlumnos.CurrentCell = frm.DataGridViewAlumnos.Rows(1).Cells(0)
 
@@ -127,6 +130,7 @@ Public Class PruebasNotas
             frm.txtExpediente.Text = "261001"
             Assert.Null(p.Pulsar(frm.btnBuscar))
             Assert.Equal("GARCÍA", frm.txtApellidos.Text)
+            frm.txtExpediente.Text = "269999"
 
             Assert.Null(Añadir(p, frm, "11002", #6/15/2026#, "3"))
             Assert.Equal(0.0, p.Consultar("SELECT TotalCreditos FROM Alumnos"))
@@ -135,6 +139,7 @@ Public Class PruebasNotas
             Assert.Equal(6.0, p.Consultar("SELECT TotalCreditos FROM Alumnos"))
             Assert.Null(Añadir(p, frm, "11001", #9/1/2026#, "5"))
             Assert.Equal(15.0, p.Consultar("SELECT TotalCreditos FROM Alumnos"))
+            Assert.Equal(3L, p.Consultar("SELECT COUNT(*) FROM Notas WHERE Expediente = '261001'"))
         End Using
     End Sub
 
