@@ -26,7 +26,7 @@ Partial Class MDIUniversidad
         Me.toolStripSeparator = New System.Windows.Forms.ToolStripSeparator
         Me.SalirToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.EditarToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.DeshacerToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.BuscarYEditarDatosToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.HerramientasToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.IntroducirNotasToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuStrip1.SuspendLayout()
@@ -70,17 +70,17 @@ Partial Class MDIUniversidad
         '
         'EditarToolStripMenuItem
         '
-        Me.EditarToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DeshacerToolStripMenuItem})
+        Me.EditarToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BuscarYEditarDatosToolStripMenuItem})
         Me.EditarToolStripMenuItem.Name = "EditarToolStripMenuItem"
         Me.EditarToolStripMenuItem.Size = New System.Drawing.Size(47, 20)
         Me.EditarToolStripMenuItem.Text = "&Editar"
         '
-        'DeshacerToolStripMenuItem
+        'BuscarYEditarDatosToolStripMenuItem
         '
-        Me.DeshacerToolStripMenuItem.Name = "DeshacerToolStripMenuItem"
-        Me.DeshacerToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.F), System.Windows.Forms.Keys)
-        Me.DeshacerToolStripMenuItem.Size = New System.Drawing.Size(225, 22)
-        Me.DeshacerToolStripMenuItem.Text = "&Buscar y editar datos"
+        Me.BuscarYEditarDatosToolStripMenuItem.Name = "BuscarYEditarDatosToolStripMenuItem"
+        Me.BuscarYEditarDatosToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.F), System.Windows.Forms.Keys)
+        Me.BuscarYEditarDatosToolStripMenuItem.Size = New System.Drawing.Size(225, 22)
+        Me.BuscarYEditarDatosToolStripMenuItem.Text = "&Buscar y editar datos"
         '
         'HerramientasToolStripMenuItem
         '
@@ -118,7 +118,7 @@ Partial Class MDIUniversidad
     Friend WithEvents toolStripSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents SalirToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents EditarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents DeshacerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BuscarYEditarDatosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HerramientasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents IntroducirNotasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 

@@ -103,7 +103,7 @@ Public Class MDIUniversidad
 
     End Sub
 
-    Private Sub DeshacerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeshacerToolStripMenuItem.Click
+    Private Sub BuscarYEditarDatosToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BuscarYEditarDatosToolStripMenuItem.Click
         frmBuscarAlumnos.MdiParent = Me
         frmBuscarAlumnos.Show()
     End Sub

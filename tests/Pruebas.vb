@@ -70,7 +70,7 @@ Public Class PruebasBuscarAlumnos
     <Fact>
     Public Sub BuscaPorExpedienteYPorParteDeLosApellidos()
         Using p As New Programa(alumnos)
-            Dim frm = p.Abrir(Of frmBuscarAlumnos)(p.Principal.DeshacerToolStripMenuItem)
+            Dim frm = p.Abrir(Of frmBuscarAlumnos)(p.Principal.BuscarYEditarDatosToolStripMenuItem)
             Assert.Null(Buscar(p, frm, 0, "261002"))
             Assert.Equal("261002", Encontrados(frm))
             Assert.Null(Buscar(p, frm, 1, "'NEI"))
@@ -88,7 +88,7 @@ Public Class PruebasBuscarAlumnos
     <Fact>
     Public Sub ElDobleClicEditaAlAlumnoDeLaFilaActual()
         Using p As New Programa(alumnos)
-            Dim frm = p.Abrir(Of frmBuscarAlumnos)(p.Principal.DeshacerToolStripMenuItem)
+            Dim frm = p.Abrir(Of frmBuscarAlumnos)(p.Principal.BuscarYEditarDatosToolStripMenuItem)
             Dim dobleClic As Reflection.MethodInfo = GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             dobleClic.Invoke(frm.DataGridViewAlumnos, {EventArgs.Empty})
             Buscar(p, frm, 0, "")
