@@ -56,19 +56,16 @@ Public Class MDIUniversidad
         Dim columnasClave(0) As DataColumn
         Dim cbAlumnos, cbNotas As OleDbCommandBuilder
 
-        columnasClave(0) = New DataColumn
         columnasClave(0) = ds.Tables("Alumnos").Columns("Expediente")
         ' A primary key lets Rows.Find look rows up by key, and a duplicate key is rejected when a
         ' row is added.
         ds.Tables("Alumnos").PrimaryKey = columnasClave
 
         ReDim columnasClave(0)
-        columnasClave(0) = New DataColumn
         columnasClave(0) = ds.Tables("Asignaturas").Columns("Codigo")
         ds.Tables("Asignaturas").PrimaryKey = columnasClave
 
         ReDim columnasClave(0)
-        columnasClave(0) = New DataColumn
         columnasClave(0) = ds.Tables("Notas").Columns("IdNota")
         ds.Tables("Notas").PrimaryKey = columnasClave
 
